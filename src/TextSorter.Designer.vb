@@ -55,6 +55,7 @@ Partial Class TextSorter
         Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
         Me.ReverseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RandomToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.IfSortToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TyushutsuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RepeatDelRToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TrimmingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -267,7 +268,7 @@ Partial Class TextSorter
         '
         'SortsToolStripMenuItem
         '
-        Me.SortsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AscSortToolStripMenuItem, Me.DescSortToolStripMenuItem, Me.ToolStripSeparator7, Me.ReverseToolStripMenuItem, Me.RandomToolStripMenuItem})
+        Me.SortsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AscSortToolStripMenuItem, Me.DescSortToolStripMenuItem, Me.ToolStripSeparator7, Me.ReverseToolStripMenuItem, Me.RandomToolStripMenuItem, Me.IfSortToolStripMenuItem})
         Me.SortsToolStripMenuItem.Name = "SortsToolStripMenuItem"
         Me.SortsToolStripMenuItem.Size = New System.Drawing.Size(87, 22)
         Me.SortsToolStripMenuItem.Text = "並び替え(&N)"
@@ -300,6 +301,12 @@ Partial Class TextSorter
         Me.RandomToolStripMenuItem.Name = "RandomToolStripMenuItem"
         Me.RandomToolStripMenuItem.Size = New System.Drawing.Size(184, 22)
         Me.RandomToolStripMenuItem.Text = "ランダムに並び替え"
+        '
+        'IfSortToolStripMenuItem
+        '
+        Me.IfSortToolStripMenuItem.Name = "IfSortToolStripMenuItem"
+        Me.IfSortToolStripMenuItem.Size = New System.Drawing.Size(184, 22)
+        Me.IfSortToolStripMenuItem.Text = "条件を指定してソート"
         '
         'TyushutsuToolStripMenuItem
         '
@@ -453,5 +460,6 @@ Partial Class TextSorter
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents RandomToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StrJoinToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IfSortToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class

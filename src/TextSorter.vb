@@ -225,6 +225,10 @@ Public Class TextSorter
         Me.joinTextDl()
     End Sub
 
+    Private Sub IfSortToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IfSortToolStripMenuItem.Click
+        Me.ifSortDl()
+    End Sub
+
     Private Sub VerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerToolStripMenuItem.Click
         My.Forms.AboutBox1.ShowDialog()
     End Sub
@@ -339,25 +343,25 @@ Public Class TextSorter
                 len = -1
                 ascF = ss1.AscRadioButton.Checked
 
-                If index = "" Then
+                If ss1.indexTextBox.Text = "" Then
                     ss1.Dispose()
                     Exit Sub
                 Else
                     Try
-                        index = CInt(ss1.indexTextBox.ToString)
+                        index = CInt(ss1.indexTextBox.Text)
                         If index = 0 Then
                             index = index + 1
                         End If
                     Catch eMsg As Exception
                     End Try
                     Try
-                        If ss1.lenTextBox.ToString <> "" Then
-                            len = CInt(ss1.lenTextBox.ToString)
+                        If ss1.lenTextBox.Text <> "" Then
+                            len = CInt(ss1.lenTextBox.Text)
                         End If
                     Catch eMsg As Exception
                     End Try
 
-
+                    MfSortTextList(index, len, ascF)
                 End If
             End If
             ss1.Dispose()
@@ -889,8 +893,8 @@ Public Class TextSorter
 
                 ' index is now 0-based. The key is len characters from index, or the rest of the
                 ' line if it is shorter, or "" if the line ends before index. Example: index 2 and
-                ' len 3 give "bcd" for "abcdef" and "bc" for "abc".
-                If tmpListSub(i).Length - 1 >= index + len Then
+                ' len 3 give "bcd" for "abcdef" and "bc" for "abc". len -1 (left empty) takes the rest.
+                If len <> -1 And tmpListSub(i).Length - 1 >= index + len Then
                     tmpListSub(i) = tmpListSub(i).Substring(index, len)
                 ElseIf tmpListSub(i).Length - 1 >= index Then
                     tmpListSub(i) = tmpListSub(i).Substring(index)
