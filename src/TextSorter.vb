@@ -515,15 +515,11 @@ Public Class TextSorter
             End If
             ' ドラッグ＆ドロップ処理 
             Dim text As String = CType(sendWk.Items(Me.beforItemIndex), String)
-            ' DoDragDrop blocks until the drop ends. TextListBox_DragDrop therefore runs inside
-            ' this call, while beforItemIndex still holds the source line.
+            ' Under Mono, DoDragDrop can return before TextListBox_DragDrop runs, so beforItemIndex
+            ' is left holding the source line. TextListBox_DragDrop and the next press reset it.
             Dim dragResult As DragDropEffects = sendWk.DoDragDrop(text, _
               DragDropEffects.All)
         End If
-
-        ' Reset after the drag completes so no stale source index survives.
-        Me.beforItemIndex = -1
-        Me.afterItemIndex = -1
 
     End Sub
 
