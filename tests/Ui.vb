@@ -121,8 +121,8 @@ Friend Module Ui
     ''' </summary>
     Friend Sub Press(ByVal form As Form, ByVal keys As String)
         Xdo("windowfocus --sync " & form.Handle.ToString)
-        ' Mono can leave no control focused after a file dialog closes, and the keys would then
-        ' reach no window, as a user sees who must click into the window first.
+        ' Mono can leave no control focused after a file dialog closes; keys then reach nothing
+        ' until the user clicks into the window. Focusing the form stands for that click.
         If Not form.ContainsFocus Then form.Focus()
         Xdo("key " & keys)
     End Sub

@@ -12,12 +12,14 @@ Public Class WindowJobTests
                 ' ヘルプ > バージョン情報 by its access keys. Mono gives each label an X window named by
                 ' its text, so what the box shows is read from the window names.
                 Xdo("key alt+h sleep 0.3 key v")
-                Dim search As String = "search --onlyvisible --pid " & program.Id & " --name "
-                Assert.Equal("バージョン " & version, Xdo(search.Replace("search", "search --sync") & version.Replace(".", "\.") & "$ getwindowname"))
+                Dim windows As String = " --onlyvisible --pid " & program.Id & " --name "
+                Dim versionLabel As String = version.Replace(".", "\.") & "$"
+                Assert.Equal("バージョン " & version, Xdo("search --sync" & windows & versionLabel & " getwindowname"))
                 ' The main window and the box's title label.
-                Assert.Equal(2, Xdo(search & "^TextSorter$").Split(CChar(vbLf)).Length)
+                Assert.Equal(2, Xdo("search" & windows & "^TextSorter$").Split(CChar(vbLf)).Length)
+                ' OK closes the box.
                 Xdo("key Return")
-                Assert.Equal("", Xdo(search & version.Replace(".", "\.") & "$"))
+                Assert.Equal("", Xdo("search" & windows & versionLabel))
             Finally
                 program.Kill()
             End Try
