@@ -444,11 +444,13 @@ Public Class TextSorter
 
     Private Sub TextListBox_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TextListBox.DragEnter
 
-        ' Dropped files are opened (Copy). A dragged string is a reorder within the list (Move).
+        ' Dropped files are opened (Copy). A string dragged from a line of this list, which
+        ' TextListBox_MouseDown records, is a reorder within the list (Move). Text from elsewhere
+        ' is refused.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
 
-        ElseIf (e.Data.GetDataPresent(GetType(System.String))) Then
+        ElseIf (e.Data.GetDataPresent(GetType(System.String))) And Me.beforItemIndex <> -1 Then
             e.Effect = DragDropEffects.Move
 
         Else
