@@ -382,18 +382,20 @@ Public Class TextSorter
                 Dim stSaveFileName As String = s1.FileName
                 ' The name is copied out before the dialog is disposed.
                 s1.Dispose()
-                Dim sw As New System.IO.StreamWriter(stSaveFileName, _
+                ' Using closes the file even when a write fails.
+                Using sw As New System.IO.StreamWriter(stSaveFileName, _
                                                      False, _
                                                      System.Text.Encoding.Default)
-                Dim element As String
-                For Each element In TextListBox.Items
-                    sw.WriteLine(element)
-                Next element
-                sw.Close()
-                ' Reached only if every line was written. Any failure skips the message and is
-                ' swallowed.
+                    Dim element As String
+                    For Each element In TextListBox.Items
+                        sw.WriteLine(element)
+                    Next element
+                End Using
+                ' Reached only if every line was written and the file closed. A failure is shown
+                ' instead.
                 MsgLabel.Text = "ファイル保存しました。"
-            Catch
+            Catch eMsg As Exception
+                MessageBox.Show("ファイルを保存できませんでした。" & vbCrLf & eMsg.Message, "ファイル保存")
             End Try
         End If
 
@@ -403,7 +405,7 @@ Public Class TextSorter
 
         Dim o1 As New OpenFileDialog
         o1.Title = "テキストファイルの参照"
-        o1.InitialDirectory = "C\:"
+        o1.InitialDirectory = "C:\"
         o1.Filter = "テキスト ファイル(*.txt)|*.txt|すべてのファイル(*.*)|*.*"
         If o1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.Open(o1.FileName)
@@ -421,14 +423,14 @@ Public Class TextSorter
         lastOpenFileName = IO.Path.GetFileName(fileName)
 
         Try
-            If PluralFileCheckBox.Checked = False Then
-                ' In single-file mode the list is cleared before the file is read. It is emptied
-                ' even if opening the file then fails.
-                TextListBox.Items.Clear()
-            End If
             ' Encoding.Default is the system ANSI code page. SaveFileDl writes with the same
             ' encoding, so files round-trip.
             Dim sr As New StreamReader(fileName, System.Text.Encoding.Default)
+            If PluralFileCheckBox.Checked = False Then
+                ' In single-file mode the list is cleared once the file is open, so a file that
+                ' can't be opened leaves it as it was.
+                TextListBox.Items.Clear()
+            End If
             While sr.Peek <> -1
                 Dim stBuffer As String
                 stBuffer = sr.ReadLine
@@ -436,7 +438,8 @@ Public Class TextSorter
                 MsgLabel.Text = "ファイルを開きました。 ( " & lastOpenFileName & " )"
             End While
             sr.Close()
-        Catch
+        Catch eMsg As Exception
+            MessageBox.Show("ファイルを開けませんでした。" & vbCrLf & eMsg.Message, "ファイルを開く")
         End Try
 
     End Sub

@@ -107,6 +107,25 @@ Public Class FileJobTests
     End Sub
 
     <Fact>
+    Public Sub SaveThatFailsSaysSo()
+        WithMainForm(
+            Sub(form)
+                SetLines(form, "a")
+                Dim told As String = Nothing
+                ' No one, root included, can make a file in /proc.
+                ChooseFile("/proc/saved.txt")
+                Answer(Of Form)(
+                    Sub(box)
+                        told = box.Text
+                        CType(box.AcceptButton, Button).PerformClick()
+                    End Sub, "ファイル保存")
+                form.SaveToolStripMenuItem.PerformClick()
+                Assert.Equal("ファイル保存", told)
+                Assert.NotEqual("ファイル保存しました。", form.MsgLabel.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Job06_QuitClosesTheWindow()
         WithMainForm(
             Sub(form)

@@ -11,9 +11,13 @@ Friend Module Ui
                 ' My.Forms is per thread, so each test gets a new main window.
                 Dim form As TextSorter.TextSorter = TextSorter.My.MyProject.Forms.TextSorter
                 Try
+                    ' Form1_Load opens the test runner's own arguments as files, and says so of each
+                    ' it can't open: close those boxes, then start empty, in single-file mode.
+                    Dim unreadable As New Windows.Forms.Timer With {.Interval = 50}
+                    AddHandler unreadable.Tick, Sub() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "ファイルを開く")?.Close()
+                    unreadable.Start()
                     form.Show()
-                    ' Form1_Load opened the test runner's own arguments as files: start empty, in
-                    ' single-file mode.
+                    unreadable.Dispose()
                     form.ClearButton.PerformClick()
                     form.PluralFileCheckBox.Checked = False
                     body(form)
