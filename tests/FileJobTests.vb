@@ -79,11 +79,7 @@ Public Class FileJobTests
         WithMainForm(
             Sub(form)
                 form.PluralFileCheckBox.Checked = True
-                ' A file manager's drag: press on another window, move onto the list, release there.
-                Xdo("mousemove " & PointOf(form.MsgLabel) & " mousedown 1")
-                Dim drag As Process = XdoStart("sleep 0.3 mousemove " & PointOf(form.TextListBox) & " sleep 0.3 mousemove_relative 5 5 sleep 0.3 mouseup 1")
-                form.MsgLabel.DoDragDrop(New DataObject(DataFormats.FileDrop, {first, second}), DragDropEffects.Copy)
-                WaitFor(drag)
+                DragFromElsewhere(form, New DataObject(DataFormats.FileDrop, {first, second}), PointOf(form.TextListBox))
                 Assert.Equal({"f1", "s1", "s2"}, Lines(form))
             End Sub)
     End Sub

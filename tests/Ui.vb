@@ -132,6 +132,17 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
+    ''' Another program's drag, such as a file manager's: presses the left button outside the list,
+    ''' moves to the target point, "x y", and releases there, dragging data.
+    ''' </summary>
+    Friend Sub DragFromElsewhere(ByVal form As TextSorter.TextSorter, ByVal data As Object, ByVal target As String)
+        Xdo("mousemove " & PointOf(form.MsgLabel) & " mousedown 1")
+        Dim drag As Process = XdoStart("sleep 0.3 mousemove " & target & " sleep 0.3 mousemove_relative 0 1 sleep 0.3 mouseup 1")
+        form.MsgLabel.DoDragDrop(data, DragDropEffects.All)
+        WaitFor(drag)
+    End Sub
+
+    ''' <summary>
     ''' The screen point, as "x y", in the middle of the list's line at index.
     ''' </summary>
     Friend Function LinePoint(ByVal form As TextSorter.TextSorter, ByVal index As Integer) As String

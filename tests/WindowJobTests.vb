@@ -62,11 +62,7 @@ Public Class WindowJobTests
         WithMainForm(
             Sub(form)
                 SetLines(form, "l0", "l1")
-                ' Another program's text drag: press outside the list, move onto a line, release.
-                Xdo("mousemove " & PointOf(form.MsgLabel) & " mousedown 1")
-                Dim drag As Process = XdoStart("sleep 0.3 mousemove " & LinePoint(form, 0) & " sleep 0.3 mousemove_relative 0 1 sleep 0.3 mouseup 1")
-                form.MsgLabel.DoDragDrop("text", DragDropEffects.All)
-                WaitFor(drag)
+                DragFromElsewhere(form, "text", LinePoint(form, 0))
                 Assert.Equal({"l0", "l1"}, Lines(form))
             End Sub)
     End Sub
