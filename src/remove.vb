@@ -23,7 +23,7 @@ Public Class remove
         Close()
     End Sub
 
-    Private Sub Form1_KeyUp( _
+    Private Sub Form1_KeyDown( _
        ByVal sender As System.Object, _
        ByVal e As System.Windows.Forms.KeyEventArgs) _
        Handles Me.KeyDown

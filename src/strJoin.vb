@@ -14,10 +14,7 @@ Public Class strJoin
         Me.Close()
     End Sub
 
-    ''' <summary>
-    ''' Runs on KeyDown despite its name.
-    ''' </summary>
-    Private Sub Form1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = Keys.Escape Then
             Me.Close()
