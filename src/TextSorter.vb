@@ -271,7 +271,7 @@ Public Class TextSorter
             Dim rep1 As New replaceAll
             If rep1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 searchTargetStr = rep1.SearchTextBox.Text
-                ReplaceText(searchTargetStr, rep1.ReplaceTextBox.Text.ToString)
+                ReplaceText(searchTargetStr, rep1.ReplaceTextBox.Text)
             End If
             rep1.Dispose()
         End If
@@ -293,8 +293,8 @@ Public Class TextSorter
             Dim s1 As New strJoin
             If s1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 If s1.JoinTextBox.ToString <> "" Then
-                    Dim joinStrM As String = s1.JoinTextBox.Text.ToString()
-                    Dim joinStrU As String = s1.JoinTextBox.Text.ToString()
+                    Dim joinStrM As String = s1.JoinTextBox.Text
+                    Dim joinStrU As String = s1.JoinTextBox.Text
                     ' Only the prefix is kept when MaeRadioButton is checked, and only the suffix
                     ' when UshiroRadioButton is. With neither, the text goes on both ends.
                     If s1.MaeRadioButton.Checked Then
@@ -322,7 +322,7 @@ Public Class TextSorter
             Dim eMsg As Exception
             If u1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Try
-                    TextListBox.Items.Item(TextListBox.SelectedIndex) = u1.UpdateTextBox.Text.ToString
+                    TextListBox.Items.Item(TextListBox.SelectedIndex) = u1.UpdateTextBox.Text
                 Catch eMsg
                 End Try
             End If
@@ -409,9 +409,7 @@ Public Class TextSorter
         o1.Filter = "テキスト ファイル(*.txt)|*.txt|すべてのファイル(*.*)|*.*"
         If o1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.Open(o1.FileName)
-            If o1 IsNot Nothing Then
-                DirectCast(o1, IDisposable).Dispose()
-            End If
+            o1.Dispose()
         End If
 
     End Sub
@@ -522,8 +520,7 @@ Public Class TextSorter
             Dim text As String = CType(sendWk.Items(Me.beforItemIndex), String)
             ' Under Mono, DoDragDrop can return before TextListBox_DragDrop runs, so beforItemIndex
             ' is left holding the source line. TextListBox_DragDrop and the next press reset it.
-            Dim dragResult As DragDropEffects = sendWk.DoDragDrop(text, _
-              DragDropEffects.All)
+            sendWk.DoDragDrop(text, DragDropEffects.All)
         End If
 
     End Sub
