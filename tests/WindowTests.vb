@@ -1,11 +1,11 @@
 ''' <summary>
-''' Jobs 25 to 27 of shared/JOBS.md: version box, moving a line by a right-button drag, Escape; and
-''' what every job does with an empty list.
+''' The version box, moving a line by a right-button drag, Escape; and what every command does
+''' with an empty list.
 ''' </summary>
-Public Class WindowJobTests
+Public Class WindowTests
 
     <Fact>
-    Public Sub Job25_VersionBoxShowsTheNameAndVersion()
+    Public Sub VersionBoxShowsTheNameAndVersion()
         Dim version As String = GetType(TextSorter.TextSorter).Assembly.GetName().Version.ToString
         Using program As Process = StartProgram()
             Try
@@ -35,7 +35,7 @@ Public Class WindowJobTests
     End Sub
 
     <Fact>
-    Public Sub Job26_RightButtonDragMovesALineDown()
+    Public Sub RightButtonDragMovesALineDown()
         WithMainForm(
             Sub(form)
                 SetLines(form, "l0", "l1", "l2", "l3", "l4")
@@ -68,7 +68,7 @@ Public Class WindowJobTests
     End Sub
 
     <Fact>
-    Public Sub Job27_EscapeClearsTheSelectionAndClosesEachDialog()
+    Public Sub EscapeClearsTheSelectionAndClosesEachDialog()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a", "b")
@@ -89,7 +89,7 @@ Public Class WindowJobTests
     End Sub
 
     <Fact>
-    Public Sub JobsOnAnEmptyListDoNothing()
+    Public Sub CommandsOnAnEmptyListDoNothing()
         WithMainForm(
             Sub(form)
                 Dim status As String = form.MsgLabel.Text

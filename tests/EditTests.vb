@@ -1,11 +1,10 @@
 ''' <summary>
-''' Jobs 7 to 15 of shared/JOBS.md: copy, cut, delete, edit, add, search, replace, delete by a
-''' string, clear.
+''' The 編集 menu: copy, cut, delete, edit, add, search, replace, delete by a string, clear.
 ''' </summary>
-Public Class EditJobTests
+Public Class EditTests
 
     <Fact>
-    Public Sub Job07_CopyPutsTheSelectedLineOnTheClipboard()
+    Public Sub CopyPutsTheSelectedLineOnTheClipboard()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a", "copied")
@@ -17,7 +16,7 @@ Public Class EditJobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_CutMovesTheSelectedLineToTheClipboard()
+    Public Sub CutMovesTheSelectedLineToTheClipboard()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a", "cut", "c")
@@ -29,7 +28,7 @@ Public Class EditJobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_DeleteRemovesTheSelectedLineAndSelectsTheNext()
+    Public Sub DeleteRemovesTheSelectedLineAndSelectsTheNext()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a", "b", "c")
@@ -53,7 +52,7 @@ Public Class EditJobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_EditReplacesTheDoubleClickedLine()
+    Public Sub EditReplacesTheDoubleClickedLine()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a", "b")
@@ -71,7 +70,7 @@ Public Class EditJobTests
     End Sub
 
     <Fact>
-    Public Sub Job11_AddPutsTheLineAtTheGivenNumber()
+    Public Sub AddPutsTheLineAtTheGivenNumber()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a", "b")
@@ -108,7 +107,7 @@ Public Class EditJobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_SearchSelectsTheFirstMatchIgnoringCase()
+    Public Sub SearchSelectsTheFirstMatchIgnoringCase()
         WithMainForm(
             Sub(form)
                 SetLines(form, "one", "Two", "three")
@@ -143,7 +142,7 @@ Public Class EditJobTests
     End Sub
 
     <Fact>
-    Public Sub Job13_ReplaceChangesEveryOccurrenceInEveryLine()
+    Public Sub ReplaceChangesEveryOccurrenceInEveryLine()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a-a", "b")
@@ -176,7 +175,7 @@ Public Class EditJobTests
     End Sub
 
     <Fact>
-    Public Sub Job14_DeleteLinesThatContainAString()
+    Public Sub DeleteLinesThatContainAString()
         WithMainForm(
             Sub(form)
                 SetLines(form, "apple", "banana", "cherry")
@@ -208,7 +207,7 @@ Public Class EditJobTests
     End Sub
 
     <Fact>
-    Public Sub Job15_ClearEmptiesTheList()
+    Public Sub ClearEmptiesTheList()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a", "b")

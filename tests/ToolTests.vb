@@ -1,11 +1,10 @@
 ''' <summary>
-''' Jobs 21 to 24 of shared/JOBS.md: delete repeated lines, trim, delete empty lines, add a string
-''' to every line.
+''' The ツール menu: delete repeated lines, trim, delete empty lines, add a string to every line.
 ''' </summary>
-Public Class ToolJobTests
+Public Class ToolTests
 
     <Fact>
-    Public Sub Job21_DeleteRepeatedLinesKeepsTheFirstOfEach()
+    Public Sub DeleteRepeatedLinesKeepsTheFirstOfEach()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a", "b", "a", "c", "b")
@@ -16,7 +15,7 @@ Public Class ToolJobTests
     End Sub
 
     <Fact>
-    Public Sub Job22_TrimSpacesAtBothEndsLineEndsAndLineStarts()
+    Public Sub TrimSpacesAtBothEndsLineEndsAndLineStarts()
         WithMainForm(
             Sub(form)
                 SetLines(form, "  a  ")
@@ -42,7 +41,7 @@ Public Class ToolJobTests
     End Sub
 
     <Fact>
-    Public Sub Job23_DeleteEmptyLinesKeepsLinesOfSpaces()
+    Public Sub DeleteEmptyLinesKeepsLinesOfSpaces()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a", "", " ", "b")
@@ -66,7 +65,7 @@ Public Class ToolJobTests
     End Sub
 
     <Fact>
-    Public Sub Job24_AddAStringToBothEndsOfEveryLine()
+    Public Sub AddAStringToBothEndsOfEveryLine()
         WithMainForm(
             Sub(form)
                 SetLines(form, "a", "b")

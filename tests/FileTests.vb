@@ -1,10 +1,10 @@
 ''' <summary>
-''' Jobs 1 to 6 of shared/JOBS.md: start, open, multi-file mode, drop, save, quit.
+''' The ファイル menu, the start and dropped files: start, open, multi-file mode, drop, save, quit.
 ''' </summary>
-Public Class FileJobTests
+Public Class FileTests
 
     <Fact>
-    Public Sub Job01_StartWithTwoFilesLoadsBothInMultiFileMode()
+    Public Sub StartWithTwoFilesLoadsBothInMultiFileMode()
         Dim a As String = TempFile("a.txt", "a1", "a2")
         Dim b As String = TempFile("b.txt", "b1")
         Dim saved As String = Path.Combine(Path.GetDirectoryName(a), "saved.txt")
@@ -31,7 +31,7 @@ Public Class FileJobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_OpenReplacesTheListInSingleFileMode()
+    Public Sub OpenReplacesTheListInSingleFileMode()
         Dim file As String = TempFile("open.txt", "x", "y")
         WithMainForm(
             Sub(form)
@@ -57,7 +57,7 @@ Public Class FileJobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_MultiFileModeBoxAndMenuItemStayInStep()
+    Public Sub MultiFileModeBoxAndMenuItemStayInStep()
         WithMainForm(
             Sub(form)
                 form.PluralFileCheckBox.Checked = True
@@ -73,7 +73,7 @@ Public Class FileJobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_DroppedFilesAreOpened()
+    Public Sub DroppedFilesAreOpened()
         Dim first As String = TempFile("first.txt", "f1")
         Dim second As String = TempFile("second.txt", "s1", "s2")
         WithMainForm(
@@ -85,7 +85,7 @@ Public Class FileJobTests
     End Sub
 
     <Fact>
-    Public Sub Job05_SaveWritesTheLinesUnderTheLastOpenedName()
+    Public Sub SaveWritesTheLinesUnderTheLastOpenedName()
         Dim opened As String = TempFile("named.txt", "b", "a")
         Dim target As String = Path.Combine(Path.GetDirectoryName(opened), "out.txt")
         WithMainForm(
@@ -122,7 +122,7 @@ Public Class FileJobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_QuitClosesTheWindow()
+    Public Sub QuitClosesTheWindow()
         WithMainForm(
             Sub(form)
                 form.CloseToolStripMenuItem.PerformClick()

@@ -1,11 +1,11 @@
 ''' <summary>
-''' Jobs 16 to 20 of shared/JOBS.md: sort ascending and descending, reverse, shuffle, sort by a
-''' part of each line.
+''' The 並び替え menu: sort ascending and descending, reverse, shuffle, sort by a part of each
+''' line.
 ''' </summary>
-Public Class SortJobTests
+Public Class SortTests
 
     <Fact>
-    Public Sub Job16_SortAscending()
+    Public Sub SortAscending()
         WithMainForm(
             Sub(form)
                 SetLines(form, "b", "c", "a")
@@ -33,7 +33,7 @@ Public Class SortJobTests
     End Sub
 
     <Fact>
-    Public Sub Job17_SortDescending()
+    Public Sub SortDescending()
         WithMainForm(
             Sub(form)
                 SetLines(form, "b", "c", "a")
@@ -44,7 +44,7 @@ Public Class SortJobTests
     End Sub
 
     <Fact>
-    Public Sub Job18_ReverseTheOrder()
+    Public Sub ReverseTheOrder()
         WithMainForm(
             Sub(form)
                 SetLines(form, "1", "3", "2")
@@ -55,7 +55,7 @@ Public Class SortJobTests
     End Sub
 
     <Fact>
-    Public Sub Job19_ShuffleKeepsEveryLineInAnotherOrder()
+    Public Sub ShuffleKeepsEveryLineInAnotherOrder()
         WithMainForm(
             Sub(form)
                 Dim before As String() = Enumerable.Range(1, 20).Select(Function(i) CStr(i)).ToArray()
@@ -85,7 +85,7 @@ Public Class SortJobTests
     End Sub
 
     <Fact>
-    Public Sub Job20_SortByPartOfEachLine()
+    Public Sub SortByPartOfEachLine()
         WithMainForm(
             Sub(form)
                 SetLines(form, "b2", "a3", "c1")
