@@ -76,14 +76,18 @@ Friend Module Ui
 
     ''' <summary>
     ''' Runs xdotool, which gives real X input as a user's keyboard and mouse do, and returns what
-    ''' it printed once it is done.
+    ''' it printed once it is done. xdotool stops with BadWindow when a window that this process
+    ''' closes goes while it walks the window tree; it is then run again.
     ''' </summary>
     Friend Function Xdo(ByVal args As String) As String
-        Return WaitFor(XdoStart(args))
+        Dim xdotool As Process = XdoStart(args)
+        Dim output As String = WaitFor(xdotool)
+        If xdotool.StandardError.ReadToEnd().Contains("BadWindow") Then Return Xdo(args)
+        Return output
     End Function
 
     Friend Function XdoStart(ByVal args As String) As Process
-        Return Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
     End Function
 
     ''' <summary>
